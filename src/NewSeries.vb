@@ -8,7 +8,7 @@ Public Class NewSeries
                 ' For example, "Demo" writes RD & "Demo\Demo.txt" holding "Demo".
                 Main_frm.WriteFile(Main_frm.RD & Name_txt.Text & "\" & Name_txt.Text & ".txt", Name_txt.Text)
                 Main_frm.CP = Name_txt.Text
-                Me.Hide()
+                Me.DialogResult = Windows.Forms.DialogResult.OK
                 Main_frm.Text = "GarvoRa - [" & Name_txt.Text & "]"
                 ' Cleared after its last use, so the hidden dialog reopens blank.
                 Name_txt.Text = ""
@@ -27,7 +27,7 @@ Public Class NewSeries
                 System.IO.Directory.CreateDirectory(Main_frm.RD & Name_txt.Text)
                 Main_frm.WriteFile(Main_frm.RD & Name_txt.Text & "\" & Name_txt.Text & ".txt", Name_txt.Text)
                 Main_frm.CP = Name_txt.Text
-                Me.Hide()
+                Me.DialogResult = Windows.Forms.DialogResult.OK
                 Main_frm.Text = "GarvoRa - [" & Name_txt.Text & "]"
                 Name_txt.Text = ""
                 Main_frm.Actions_lbx.Items.Clear()

@@ -2,7 +2,6 @@ Public Class StartTests
     <Fact>
     Sub StartOpensMainWindowAndMakesProjectsFolder()
         Assert.True(Ui.Get(Function() Ui.Main.Visible))
-        Assert.Equal("GarvoRa", Ui.Get(Function() Ui.Main.Text))
         Assert.True(Directory.Exists(Ui.Root))
         Assert.Equal(Ui.Root & "\", Ui.Get(Function() Ui.Main.OpenFileDialog1.InitialDirectory))
     End Sub

@@ -63,6 +63,17 @@ Module Ui
         Return text
     End Function
 
+    ''' <summary>
+    ''' Runs open (which shows a modal dialog) on the forms' thread, runs inside once the dialog is
+    ''' up, and returns whether the dialog has ended within five seconds.
+    ''' </summary>
+    Function Modal(dialog As Form, open As Action, inside As Action) As Boolean
+        Dim run = Main.BeginInvoke(open)
+        If Not WaitFor(Function() dialog.Visible) Then Return False
+        [Do](inside)
+        Return run.AsyncWaitHandle.WaitOne(5000)
+    End Function
+
     ''' <summary>Makes a project folder under RD holding the given step files, 1.sck, 2.sck, ...</summary>
     Function MakeProject(name As String, ParamArray steps As String()) As String
         Dim folder = Path.Combine(Root, name)
