@@ -66,13 +66,13 @@ Public Class Main_frm
         If System.IO.File.Exists(URL) Then System.IO.File.Delete(URL)
     End Function
     ''' <summary>
-    ''' Adds every file under URL matching Filter, searching subfolders too. The URL prefix and
-    ''' ".sck" are stripped from each entry.
+    ''' Adds every file under URL matching Filter, searching subfolders too, in step-number order.
+    ''' The URL prefix and ".sck" are stripped from each entry.
     ''' </summary>
     Function RecursiveSearch(ByVal URL As String, ByVal Filter As String, ByVal Listbox As ListBox)
         Dim dir As New DirectoryInfo(URL)
-        For Each sFile As String In My.Computer.FileSystem.GetFiles(URL, FileIO.SearchOption.SearchAllSubDirectories, Filter)
-            Listbox.Items.Add(sFile.Replace(URL & "\", "").Replace(".sck", ""))
+        For Each sFile As String In My.Computer.FileSystem.GetFiles(URL, FileIO.SearchOption.SearchAllSubDirectories, Filter).OrderBy(Function(f) Val(Path.GetFileName(f)))
+            Listbox.Items.Add(sFile.Replace("/", "\").Replace(URL.Replace("/", "\") & "\", "").Replace(".sck", ""))
         Next
     End Function
 
@@ -112,7 +112,7 @@ Public Class Main_frm
                 ' 46 is the Delete key. It always removes the highest-numbered step, whatever is
                 ' selected, so the remaining steps stay numbered 1 to n for playback.
                 If e.KeyValue = 46 Then
-                    KillFile(RD & "" & CP & "\" & Actions_lbx.Items.Count & ".SCK")
+                    KillFile(RD & "" & CP & "\" & Actions_lbx.Items.Count & ".sck")
                     Actions_lbx.Items.RemoveAt(Actions_lbx.Items.Count - 1)
                     ActionCount_lbl.Text = Actions_lbx.Items.Count & " Action(s)"
                 End If
@@ -448,7 +448,7 @@ Public Class Main_frm
     Private Sub Code_txt_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Code_txt.LostFocus
         If Not Code_txt.Text = "" Then
             If Not CP = "" Then
-                WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem & ".SCK", Code_txt.Text)
+                WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem & ".sck", Code_txt.Text)
             Else
                 MsgBox("This file is empty!", MsgBoxStyle.Critical)
             End If
@@ -457,7 +457,7 @@ Public Class Main_frm
     Private Sub SaveCode_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveCode_btn.Click
         If Not CP = "" Then
             If Not Code_txt.Text = "" Then
-                WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem & ".SCK", Code_txt.Text)
+                WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem & ".sck", Code_txt.Text)
             Else
                 MsgBox("This file is empty!", MsgBoxStyle.Critical)
             End If

@@ -24,7 +24,7 @@ Public Class NewSeriesTests
 
     <Fact>
     Sub OkWithInvalidNameShowsErrorAndExistingNameIsReplacedOnYes()
-        Dim old = Ui.MakeProject("Taken", Ui.Keys("x", False, 100))
+        Dim old = Ui.MakeProject("Taken", Ui.KeyStep("x", False, 100))
         Assert.True(Ui.Modal(Dialog, Sub() Ui.Main.NewToolStripMenuItem.PerformClick(),
                              Sub()
                                  Dialog.Name_txt.Text = "a?b"

@@ -15,17 +15,23 @@ Module Ui
         Dim f As GarvoRa.Main_frm = Nothing
         Dim ready As New ManualResetEvent(False)
         Dim rd = Root & "\" ' read here: the thread would wait on this module's initialisation
+        Dim failure As Exception = Nothing
         Dim t As New Thread(Sub()
-                                f = GarvoRa.My.MyProject.Forms.Main_frm
-                                f.RD = rd
-                                f.Show()
+                                Try
+                                    f = GarvoRa.My.MyProject.Forms.Main_frm
+                                    f.RD = rd
+                                    f.Show()
+                                Catch ex As Exception
+                                    failure = ex
+                                End Try
                                 ready.Set()
-                                Application.Run(f)
+                                If failure Is Nothing Then Application.Run(f)
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
         t.IsBackground = True
         t.Start()
         ready.WaitOne()
+        If failure IsNot Nothing Then Throw New Exception("The main form did not start", failure)
         Return f
     End Function
 
@@ -85,11 +91,22 @@ Module Ui
         Return folder
     End Function
 
-    Function Mouse(button As String, x As Integer, y As Integer, delay As Integer) As String
+    ''' <summary>Opens the project as File > Open does (CP, the buttons), listing it through Refresh.</summary>
+    Sub Open(name As String)
+        [Do](Sub()
+                 Main.CP = name
+                 Main.Save_btn.Enabled = True
+                 Main.Stop_btn.Enabled = True
+                 Main.Play_btn.Enabled = True
+                 Main.Refresh_btn.PerformClick()
+             End Sub)
+    End Sub
+
+    Function MouseStep(button As String, x As Integer, y As Integer, delay As Integer) As String
         Return "<?xml version=""1.0"" encoding=""utf-8""?><MouseClick><Button>" & button & "</Button><X>" & x & "</X><Y>" & y & "</Y><Delay>" & delay & "</Delay></MouseClick>"
     End Function
 
-    Function Keys(message As String, enter As Boolean, delay As Integer) As String
+    Function KeyStep(message As String, enter As Boolean, delay As Integer) As String
         Return "<?xml version=""1.0"" encoding=""utf-8""?><Keypress><Message>" & message & "</Message><Enter>" & enter & "</Enter><Delay>" & delay & "</Delay></Keypress>"
     End Function
 
