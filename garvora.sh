@@ -4,9 +4,9 @@
 # Both use the DISPLAY given, or start an Xvfb of their own when none is set.
 set -e
 cd "$(dirname "$0")"
-if ! command -v mono >/dev/null || ! command -v Xvfb >/dev/null || [ ! -e /usr/include/X11/extensions/XTest.h ]; then
+if ! command -v mono >/dev/null || ! command -v Xvfb >/dev/null || ! command -v xdotool >/dev/null || [ ! -e /usr/include/X11/extensions/XTest.h ]; then
     apt-get update
-    apt-get install -y --no-install-recommends mono-devel xvfb xauth gcc libx11-dev libxtst-dev
+    apt-get install -y --no-install-recommends mono-devel xvfb xauth xdotool gcc libx11-dev libxtst-dev
 fi
 mkdir -p stubs/bin
 gcc -shared -fPIC -o stubs/bin/User32.dll stubs/user32.c -lX11 -lXtst
