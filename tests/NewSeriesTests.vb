@@ -15,6 +15,11 @@ Public Class NewSeriesTests
     End Sub
 
     <Fact>
+    Sub CancelClosesDialog()
+        Assert.True(Ui.Modal(Dialog, Sub() Ui.Main.NewToolStripMenuItem.PerformClick(), Sub() Dialog.Cancel_Button.PerformClick()))
+    End Sub
+
+    <Fact>
     Sub CheckValidRefusesEmptyNameAndNamesWithSlashBackslashQuestionMarkOrStar()
         For Each bad In {"", "a/b", "a\b", "a?", "a*"}
             Assert.False(Ui.Main.CheckValid(bad), bad)

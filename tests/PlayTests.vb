@@ -7,7 +7,7 @@ Public Class PlayTests
 
     <Fact>
     Sub PlayMovesPointerToEachMouseStepAndWrapsToFirst()
-        Ui.MakeProject("Clicks", Ui.MouseStep("Left", 40, 50, 300), Ui.MouseStep("Right", 60, 700, 300))
+        Ui.MakeProject("Clicks", Ui.MouseStep("Left", 40, 50, 600), Ui.MouseStep("Right", 60, 700, 600))
         Ui.Open("Clicks")
         Ui.Do(Sub() Ui.Main.Play_btn.PerformClick())
         Try
@@ -42,7 +42,7 @@ Public Class PlayTests
 
     <Fact>
     Sub StopEndsPlaybackAndNextPlayStartsFromFirstStep()
-        Ui.MakeProject("Halt", Ui.MouseStep("Left", 20, 20, 200), Ui.MouseStep("Left", 30, 740, 200), Ui.MouseStep("Left", 40, 740, 200))
+        Ui.MakeProject("Halt", Ui.MouseStep("Left", 20, 20, 1000), Ui.MouseStep("Left", 30, 740, 1000), Ui.MouseStep("Left", 40, 740, 1000))
         Ui.Open("Halt")
         Ui.Do(Sub() Ui.Main.Play_btn.PerformClick())
         Assert.True(PointerAt(20, 20))

@@ -3,8 +3,7 @@ Public Class StepListTests
     Sub OpenAndRefreshListStepsByNumberInOrder()
         Ui.MakeProject("Eleven", Enumerable.Range(1, 11).Select(Function(n) Ui.KeyStep("m" & n, False, 100)).ToArray())
         Ui.Open("Eleven")
-        Assert.Equal(Enumerable.Range(1, 11).Select(Function(n) CStr(n)), Ui.Get(Function() Ui.Main.Actions_lbx.Items.Cast(Of Object).Select(Function(o) CStr(o)).ToArray()))
-        Assert.Equal("11 Action(s)", Ui.Get(Function() Ui.Main.ActionCount_lbl.Text))
+        Assert.Equal(Enumerable.Range(1, 11).Select(Function(n) CStr(n)).Concat({"11 Action(s)"}), Ui.Listed())
     End Sub
 
     <Fact>
@@ -34,7 +33,6 @@ Public Class StepListTests
         Ui.Do(Sub() Ui.Raise(Ui.Main.Actions_lbx, "OnKeyDown", New KeyEventArgs(Keys.Delete)))
         Assert.False(File.Exists(Path.Combine(folder, "4.sck")))
         Assert.True(File.Exists(Path.Combine(folder, "3.sck")))
-        Assert.Equal({"1", "2", "3"}, Ui.Get(Function() Ui.Main.Actions_lbx.Items.Cast(Of Object).Select(Function(o) CStr(o)).ToArray()))
-        Assert.Equal("3 Action(s)", Ui.Get(Function() Ui.Main.ActionCount_lbl.Text))
+        Assert.Equal({"1", "2", "3", "3 Action(s)"}, Ui.Listed())
     End Sub
 End Class

@@ -105,6 +105,11 @@ Module Ui
              End Sub)
     End Sub
 
+    ''' <summary>The step list's entries and its count label.</summary>
+    Function Listed() As String()
+        Return [Get](Function() Main.Actions_lbx.Items.Cast(Of Object).Select(Function(o) CStr(o)).Concat({Main.ActionCount_lbl.Text}).ToArray())
+    End Function
+
     Function MouseStep(button As String, x As Integer, y As Integer, delay As Integer) As String
         Return "<?xml version=""1.0"" encoding=""utf-8""?><MouseClick><Button>" & button & "</Button><X>" & x & "</X><Y>" & y & "</Y><Delay>" & delay & "</Delay></MouseClick>"
     End Function
