@@ -17,7 +17,7 @@ if [ -z "$DISPLAY" ]; then
     Xvfb :77 -screen 0 1024x768x24 >/dev/null 2>&1 &
     trap "kill $!" EXIT
     export DISPLAY=:77
-    sleep 1
+    for i in $(seq 50); do xdotool getmouselocation >/dev/null 2>&1 && break; sleep 0.2; done
 fi
 case "$1" in
     test) dotnet test tests/GarvoRa.Tests.vbproj ;;
