@@ -50,14 +50,11 @@ Module Ui
     ''' </summary>
     Function Answer(result As DialogResult, action As Action) As String
         Dim text As String = Nothing
-        Dim seen As Form = Nothing
         [Do](Sub()
                  Dim closer As New System.Windows.Forms.Timer With {.Interval = 50}
                  AddHandler closer.Tick, Sub()
                                              For Each box As Form In Application.OpenForms
                                                  If box.GetType().Name = "MessageBoxForm" Then
-                                                     ' Answered on the next tick, once its modal loop runs.
-                                                     If seen IsNot box Then seen = box : Exit For
                                                      closer.Stop()
                                                      text = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
                                                      box.DialogResult = result
