@@ -38,6 +38,7 @@ Public Class EditTests
         Dim folder = Ui.MakeProject("Code", Ui.KeyStep("a", False, 100))
         Ui.Open("Code")
         Dim raw = Ui.KeyStep("b", True, 200)
+        Dim edited = Ui.KeyStep("c", False, 300)
         Ui.Do(Sub()
                   Ui.Main.Actions_lbx.SelectedIndex = 0
                   Ui.Main.Main_tbc.SelectedIndex = 1
@@ -46,13 +47,13 @@ Public Class EditTests
               End Sub)
         Assert.Equal(raw, File.ReadAllText(Path.Combine(folder, "1.sck")))
         Ui.Do(Sub()
-                  Ui.Main.Code_txt.Text = Ui.KeyStep("c", False, 300)
+                  Ui.Main.Code_txt.Text = edited
                   Ui.Raise(Ui.Main.Code_txt, "OnLostFocus", EventArgs.Empty)
                   Ui.Main.Code_txt.Text = ""
               End Sub)
-        Assert.Equal(Ui.KeyStep("c", False, 300), File.ReadAllText(Path.Combine(folder, "1.sck")))
+        Assert.Equal(edited, File.ReadAllText(Path.Combine(folder, "1.sck")))
         Assert.Equal("This file is empty!", Ui.Answer(DialogResult.OK, Sub() Ui.Main.SaveCode_btn.PerformClick()))
-        Assert.Equal(Ui.KeyStep("c", False, 300), File.ReadAllText(Path.Combine(folder, "1.sck")))
+        Assert.Equal(edited, File.ReadAllText(Path.Combine(folder, "1.sck")))
         Ui.Do(Sub() Ui.Main.Main_tbc.SelectedIndex = 0)
     End Sub
 End Class
