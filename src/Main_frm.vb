@@ -150,12 +150,12 @@ Public Class Main_frm
                     Keyboard_gbx.Enabled = True
                     Click_gbx.Enabled = False
                     Message_txt.Text = xmlDoc.FirstChild.NextSibling.FirstChild.InnerText
+                    Delay_txt.Text = xmlDoc.FirstChild.NextSibling.FirstChild.NextSibling.NextSibling.InnerText
                     If xmlDoc.FirstChild.NextSibling.FirstChild.NextSibling.InnerText = "True" Then
                         Enter_chk.Checked = True
                     Else
                         Enter_chk.Checked = False
                     End If
-                    Delay_txt.Text = xmlDoc.FirstChild.NextSibling.FirstChild.NextSibling.NextSibling.InnerText
                 End If
                 ActionCount_lbl.Text = Actions_lbx.Items.Count & " Action(s)"
             Else

@@ -17,12 +17,14 @@ Public Class StepListTests
                   Assert.Equal("Right", Ui.Main.MouseButton_cmb.SelectedItem)
                   Assert.Equal({"12", "34", "500"}, {Ui.Main.X_txt.Text, Ui.Main.Y_txt.Text, Ui.Main.Delay_txt.Text})
                   Assert.Equal(File.ReadAllText(Path.Combine(folder, "1.sck")), Ui.Main.Code_txt.Text)
+                  Ui.Main.Enter_chk.Checked = False
                   Ui.Main.Actions_lbx.SelectedIndex = 1
                   Assert.True(Ui.Main.Keyboard_gbx.Enabled)
                   Assert.False(Ui.Main.Click_gbx.Enabled)
                   Assert.Equal({"hello", "700"}, {Ui.Main.Message_txt.Text, Ui.Main.Delay_txt.Text})
                   Assert.True(Ui.Main.Enter_chk.Checked)
                   Assert.Contains("<Message>hello</Message>", Ui.Main.Code_txt.Text)
+                  Assert.Contains("<Delay>700</Delay>", File.ReadAllText(Path.Combine(folder, "2.sck")))
               End Sub)
     End Sub
 
