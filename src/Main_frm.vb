@@ -5,7 +5,7 @@ Imports System.Runtime.InteropServices
 Public Class Main_frm
     Declare Auto Function SetCursorPos Lib "User32.dll" (ByVal X As Int32, ByVal Y As Int32) As Int64
     Declare Auto Function GetCursorPos Lib "User32.dll" (ByRef lpPoint As Point) As Int64
-    Declare Sub mouse_event Lib "user32" (ByVal dwFlags As Long, ByVal dx As Long, ByVal dy As Long, ByVal cButtons As Long, ByVal dwExtraInfo As Long)
+    Declare Sub mouse_event Lib "user32" (ByVal dwFlags As Integer, ByVal dx As Integer, ByVal dy As Integer, ByVal cButtons As Integer, ByVal dwExtraInfo As Integer)
 
     'Declare MouseEvents
     Public Const MOUSEEVENTF_LEFTDOWN = &H2
@@ -40,10 +40,11 @@ Public Class Main_frm
         End If
     End Function
     ''' <summary>
-    ''' Returns False for an empty name or one containing / \ ? or *, and True otherwise.
+    ''' Returns False for an empty name, one of dots alone (such as . or ..) or one containing / \ ?
+    ''' or *, and True otherwise.
     ''' </summary>
     Function CheckValid(ByVal Input As String)
-        If (Input.Contains("/") Or Input.Contains("\") Or Input.Contains("?") Or Input.Contains("*") Or Input = "") Then Return False
+        If (Input.Contains("/") Or Input.Contains("\") Or Input.Contains("?") Or Input.Contains("*") Or Input.Trim(".") = "") Then Return False
         Return True
     End Function
     ''' <summary>
@@ -165,11 +166,11 @@ Public Class Main_frm
         End Try
     End Sub
     Private Sub Save_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_btn.Click, SaveToolStripMenuItem.Click
-        If Not CP = "" Then
+        If Not CP = "" And Actions_lbx.SelectedItem IsNot Nothing Then
             ' The file format is chosen by which group box is enabled, and that is set when a step
             ' is selected in Actions_lbx. A step must be selected before saving.
             If Keyboard_gbx.Enabled = True Then
-                WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem.ToString & ".sck", StarterTag + vbNewLine + "<Keypress>" + vbNewLine + "<Message>" + Message_txt.Text + "</Message>" + vbNewLine + "<Enter>" + Enter_chk.Checked.ToString + "</Enter>" + vbNewLine + "<Delay>" + Delay_txt.Text + "</Delay>" + vbNewLine + "</Keypress>")
+                WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem.ToString & ".sck", StarterTag + vbNewLine + "<Keypress>" + vbNewLine + "<Message>" + System.Security.SecurityElement.Escape(Message_txt.Text) + "</Message>" + vbNewLine + "<Enter>" + Enter_chk.Checked.ToString + "</Enter>" + vbNewLine + "<Delay>" + Delay_txt.Text + "</Delay>" + vbNewLine + "</Keypress>")
                 ActionCount_lbl.Text = Actions_lbx.Items.Count & " Action(s)"
             Else
                 WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem.ToString & ".sck", StarterTag + vbNewLine + "<MouseClick>" + vbNewLine + "<Button>" + MouseButton_cmb.SelectedItem.ToString + "</Button>" + vbNewLine + "<X>" + X_txt.Text + "</X>" + vbNewLine + "<Y>" + Y_txt.Text + "</Y>" + vbNewLine + "<Delay>" + Delay_txt.Text + "</Delay>" + vbNewLine + "</MouseClick>")
@@ -281,9 +282,10 @@ Public Class Main_frm
             i = i + 1
         Else
             ' No file for step i means the end of the cycle, so playback wraps to step 1 and loops
-            ' until Stop. Steps must therefore be numbered 1 to n without gaps, because the first
-            ' missing number ends each pass.
+            ' until Stop, or stops when step 1 is gone too. Steps must therefore be numbered 1 to n
+            ' without gaps, because the first missing number ends each pass.
             i = 1
+            If Not File.Exists(RD & "" & CP & "\" & i & ".sck") Then Play_tmr.Stop() : Exit Sub
             Dim xmlDoc As New System.Xml.XmlDocument
             xmlDoc.Load(RD & "" & CP & "\" & i & ".sck")
             If xmlDoc.FirstChild.NextSibling.Name = "MouseClick" Then
@@ -371,9 +373,9 @@ Public Class Main_frm
     ''' field's current text is saved together.
     ''' </summary>
     Private Sub Message_txt_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Message_txt.LostFocus
-        If Not CP = "" Then
+        If Not CP = "" And Actions_lbx.SelectedItem IsNot Nothing Then
             If Keyboard_gbx.Enabled = True Then
-                WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem.ToString & ".sck", StarterTag + vbNewLine + "<Keypress>" + vbNewLine + "<Message>" + Message_txt.Text + "</Message>" + vbNewLine + "<Enter>" + Enter_chk.Checked.ToString + "</Enter>" + vbNewLine + "<Delay>" + Delay_txt.Text + "</Delay>" + vbNewLine + "</Keypress>")
+                WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem.ToString & ".sck", StarterTag + vbNewLine + "<Keypress>" + vbNewLine + "<Message>" + System.Security.SecurityElement.Escape(Message_txt.Text) + "</Message>" + vbNewLine + "<Enter>" + Enter_chk.Checked.ToString + "</Enter>" + vbNewLine + "<Delay>" + Delay_txt.Text + "</Delay>" + vbNewLine + "</Keypress>")
             Else
                 WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem.ToString & ".sck", StarterTag + vbNewLine + "<MouseClick>" + vbNewLine + "<Button>" + MouseButton_cmb.SelectedItem.ToString + "</Button>" + vbNewLine + "<X>" + X_txt.Text + "</X>" + vbNewLine + "<Y>" + Y_txt.Text + "</Y>" + vbNewLine + "<Delay>" + Delay_txt.Text + "</Delay>" + vbNewLine + "</MouseClick>")
             End If
@@ -381,9 +383,9 @@ Public Class Main_frm
     End Sub
 
     Private Sub X_txt_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles X_txt.LostFocus
-        If Not CP = "" Then
+        If Not CP = "" And Actions_lbx.SelectedItem IsNot Nothing Then
             If Keyboard_gbx.Enabled = True Then
-                WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem.ToString & ".sck", StarterTag + vbNewLine + "<Keypress>" + vbNewLine + "<Message>" + Message_txt.Text + "</Message>" + vbNewLine + "<Enter>" + Enter_chk.Checked.ToString + "</Enter>" + vbNewLine + "<Delay>" + Delay_txt.Text + "</Delay>" + vbNewLine + "</Keypress>")
+                WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem.ToString & ".sck", StarterTag + vbNewLine + "<Keypress>" + vbNewLine + "<Message>" + System.Security.SecurityElement.Escape(Message_txt.Text) + "</Message>" + vbNewLine + "<Enter>" + Enter_chk.Checked.ToString + "</Enter>" + vbNewLine + "<Delay>" + Delay_txt.Text + "</Delay>" + vbNewLine + "</Keypress>")
             Else
                 WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem.ToString & ".sck", StarterTag + vbNewLine + "<MouseClick>" + vbNewLine + "<Button>" + MouseButton_cmb.SelectedItem.ToString + "</Button>" + vbNewLine + "<X>" + X_txt.Text + "</X>" + vbNewLine + "<Y>" + Y_txt.Text + "</Y>" + vbNewLine + "<Delay>" + Delay_txt.Text + "</Delay>" + vbNewLine + "</MouseClick>")
             End If
@@ -391,9 +393,9 @@ Public Class Main_frm
     End Sub
 
     Private Sub Y_txt_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Y_txt.LostFocus
-        If Not CP = "" Then
+        If Not CP = "" And Actions_lbx.SelectedItem IsNot Nothing Then
             If Keyboard_gbx.Enabled = True Then
-                WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem.ToString & ".sck", StarterTag + vbNewLine + "<Keypress>" + vbNewLine + "<Message>" + Message_txt.Text + "</Message>" + vbNewLine + "<Enter>" + Enter_chk.Checked.ToString + "</Enter>" + vbNewLine + "<Delay>" + Delay_txt.Text + "</Delay>" + vbNewLine + "</Keypress>")
+                WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem.ToString & ".sck", StarterTag + vbNewLine + "<Keypress>" + vbNewLine + "<Message>" + System.Security.SecurityElement.Escape(Message_txt.Text) + "</Message>" + vbNewLine + "<Enter>" + Enter_chk.Checked.ToString + "</Enter>" + vbNewLine + "<Delay>" + Delay_txt.Text + "</Delay>" + vbNewLine + "</Keypress>")
             Else
                 WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem.ToString & ".sck", StarterTag + vbNewLine + "<MouseClick>" + vbNewLine + "<Button>" + MouseButton_cmb.SelectedItem.ToString + "</Button>" + vbNewLine + "<X>" + X_txt.Text + "</X>" + vbNewLine + "<Y>" + Y_txt.Text + "</Y>" + vbNewLine + "<Delay>" + Delay_txt.Text + "</Delay>" + vbNewLine + "</MouseClick>")
             End If
@@ -401,9 +403,9 @@ Public Class Main_frm
     End Sub
 
     Private Sub MouseButton_cmb_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MouseButton_cmb.LostFocus
-        If Not CP = "" Then
+        If Not CP = "" And Actions_lbx.SelectedItem IsNot Nothing Then
             If Keyboard_gbx.Enabled = True Then
-                WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem.ToString & ".sck", StarterTag + vbNewLine + "<Keypress>" + vbNewLine + "<Message>" + Message_txt.Text + "</Message>" + vbNewLine + "<Enter>" + Enter_chk.Checked.ToString + "</Enter>" + vbNewLine + "<Delay>" + Delay_txt.Text + "</Delay>" + vbNewLine + "</Keypress>")
+                WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem.ToString & ".sck", StarterTag + vbNewLine + "<Keypress>" + vbNewLine + "<Message>" + System.Security.SecurityElement.Escape(Message_txt.Text) + "</Message>" + vbNewLine + "<Enter>" + Enter_chk.Checked.ToString + "</Enter>" + vbNewLine + "<Delay>" + Delay_txt.Text + "</Delay>" + vbNewLine + "</Keypress>")
             Else
                 WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem.ToString & ".sck", StarterTag + vbNewLine + "<MouseClick>" + vbNewLine + "<Button>" + MouseButton_cmb.SelectedItem.ToString + "</Button>" + vbNewLine + "<X>" + X_txt.Text + "</X>" + vbNewLine + "<Y>" + Y_txt.Text + "</Y>" + vbNewLine + "<Delay>" + Delay_txt.Text + "</Delay>" + vbNewLine + "</MouseClick>")
             End If
@@ -411,9 +413,9 @@ Public Class Main_frm
     End Sub
 
     Private Sub Delay_txt_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Delay_txt.LostFocus
-        If Not CP = "" Then
+        If Not CP = "" And Actions_lbx.SelectedItem IsNot Nothing Then
             If Keyboard_gbx.Enabled = True Then
-                WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem.ToString & ".sck", StarterTag + vbNewLine + "<Keypress>" + vbNewLine + "<Message>" + Message_txt.Text + "</Message>" + vbNewLine + "<Enter>" + Enter_chk.Checked.ToString + "</Enter>" + vbNewLine + "<Delay>" + Delay_txt.Text + "</Delay>" + vbNewLine + "</Keypress>")
+                WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem.ToString & ".sck", StarterTag + vbNewLine + "<Keypress>" + vbNewLine + "<Message>" + System.Security.SecurityElement.Escape(Message_txt.Text) + "</Message>" + vbNewLine + "<Enter>" + Enter_chk.Checked.ToString + "</Enter>" + vbNewLine + "<Delay>" + Delay_txt.Text + "</Delay>" + vbNewLine + "</Keypress>")
             Else
                 WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem.ToString & ".sck", StarterTag + vbNewLine + "<MouseClick>" + vbNewLine + "<Button>" + MouseButton_cmb.SelectedItem.ToString + "</Button>" + vbNewLine + "<X>" + X_txt.Text + "</X>" + vbNewLine + "<Y>" + Y_txt.Text + "</Y>" + vbNewLine + "<Delay>" + Delay_txt.Text + "</Delay>" + vbNewLine + "</MouseClick>")
             End If
@@ -424,9 +426,9 @@ Public Class Main_frm
     ''' This also fires when loading a step sets Checked, which writes the file during selection.
     ''' </summary>
     Private Sub Enter_chk_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Enter_chk.CheckedChanged
-        If Not CP = "" Then
+        If Not CP = "" And Actions_lbx.SelectedItem IsNot Nothing Then
             If Keyboard_gbx.Enabled = True Then
-                WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem.ToString & ".sck", StarterTag + vbNewLine + "<Keypress>" + vbNewLine + "<Message>" + Message_txt.Text + "</Message>" + vbNewLine + "<Enter>" + Enter_chk.Checked.ToString + "</Enter>" + vbNewLine + "<Delay>" + Delay_txt.Text + "</Delay>" + vbNewLine + "</Keypress>")
+                WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem.ToString & ".sck", StarterTag + vbNewLine + "<Keypress>" + vbNewLine + "<Message>" + System.Security.SecurityElement.Escape(Message_txt.Text) + "</Message>" + vbNewLine + "<Enter>" + Enter_chk.Checked.ToString + "</Enter>" + vbNewLine + "<Delay>" + Delay_txt.Text + "</Delay>" + vbNewLine + "</Keypress>")
             Else
                 WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem.ToString & ".sck", StarterTag + vbNewLine + "<MouseClick>" + vbNewLine + "<Button>" + MouseButton_cmb.SelectedItem.ToString + "</Button>" + vbNewLine + "<X>" + X_txt.Text + "</X>" + vbNewLine + "<Y>" + Y_txt.Text + "</Y>" + vbNewLine + "<Delay>" + Delay_txt.Text + "</Delay>" + vbNewLine + "</MouseClick>")
             End If
@@ -448,7 +450,7 @@ Public Class Main_frm
     Private Sub Code_txt_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Code_txt.LostFocus
         If Not Code_txt.Text = "" Then
             If Not CP = "" Then
-                WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem & ".sck", Code_txt.Text)
+                If Actions_lbx.SelectedItem IsNot Nothing Then WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem & ".sck", Code_txt.Text)
             Else
                 MsgBox("This file is empty!", MsgBoxStyle.Critical)
             End If
@@ -457,7 +459,7 @@ Public Class Main_frm
     Private Sub SaveCode_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveCode_btn.Click
         If Not CP = "" Then
             If Not Code_txt.Text = "" Then
-                WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem & ".sck", Code_txt.Text)
+                If Actions_lbx.SelectedItem IsNot Nothing Then WriteFile(RD & "" & CP & "\" & Actions_lbx.SelectedItem & ".sck", Code_txt.Text)
             Else
                 MsgBox("This file is empty!", MsgBoxStyle.Critical)
             End If

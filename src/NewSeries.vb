@@ -20,7 +20,7 @@ Public Class NewSeries
                 MsgBox("The name is either empty or contains illegal characters!", MsgBoxStyle.Critical)
             End If
         Else
-            If Name_txt.Text.Trim() = "" Then
+            If Name_txt.Text.Trim() = "" Or Main_frm.CheckValid(Name_txt.Text) = False Then
                 MsgBox("The name is either empty or contains illegal characters!", MsgBoxStyle.Critical)
             ElseIf MsgBox("Project already exists! Would you like to replace it?", MsgBoxStyle.YesNoCancel) = MsgBoxResult.Yes Then
                 Main_frm.KillFolder(Main_frm.RD & Name_txt.Text)

@@ -36,9 +36,9 @@ long long GetCursorPos(int *point)
     return 1;
 }
 
-/* Declare Sub mouse_event Lib "user32" (dwFlags, dx, dy, cButtons, dwExtraInfo, all As Long).
+/* Declare Sub mouse_event Lib "user32" (dwFlags, dx, dy, cButtons, dwExtraInfo, all As Integer).
  * The flags are Main_frm's MOUSEEVENTF_ constants; dx and dy move nothing without a move flag. */
-void mouse_event(long long flags, long long dx, long long dy, long long buttons, long long extra)
+void mouse_event(int flags, int dx, int dy, int buttons, int extra)
 {
     Display *d = display();
     if (!d) return;

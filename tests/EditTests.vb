@@ -17,6 +17,8 @@ Public Class EditTests
         Dim folder = Ui.MakeProject("Saving", Ui.MouseStep("Left", 1, 2, 300), Ui.KeyStep("old", False, 400))
         Ui.Open("Saving")
         Ui.Do(Sub()
+                  Ui.Main.Save_btn.PerformClick() ' no step selected yet: writes nothing
+                  Ui.Raise(Ui.Main.Delay_txt, "OnLostFocus", EventArgs.Empty)
                   Ui.Main.Actions_lbx.SelectedIndex = 0
                   Ui.Main.MouseButton_cmb.SelectedIndex = 1
                   Ui.Main.X_txt.Text = "77"
@@ -26,10 +28,10 @@ Public Class EditTests
         Assert.Contains("<Button>Right</Button>" & vbNewLine & "<X>77</X>" & vbNewLine & "<Y>2</Y>" & vbNewLine & "<Delay>300</Delay>", mouse)
         Ui.Do(Sub()
                   Ui.Main.Actions_lbx.SelectedIndex = 1
-                  Ui.Main.Message_txt.Text = "new"
+                  Ui.Main.Message_txt.Text = "new & <b>"
                   Ui.Raise(Ui.Main.Message_txt, "OnLostFocus", EventArgs.Empty)
               End Sub)
-        Assert.Contains("<Keypress>" & vbNewLine & "<Message>new</Message>" & vbNewLine & "<Enter>False</Enter>" & vbNewLine & "<Delay>400</Delay>", File.ReadAllText(Path.Combine(folder, "2.sck")))
+        Assert.Contains("<Keypress>" & vbNewLine & "<Message>new &amp; &lt;b&gt;</Message>" & vbNewLine & "<Enter>False</Enter>" & vbNewLine & "<Delay>400</Delay>", File.ReadAllText(Path.Combine(folder, "2.sck")))
         Assert.Equal(mouse, File.ReadAllText(Path.Combine(folder, "1.sck")))
     End Sub
 
@@ -37,6 +39,11 @@ Public Class EditTests
     Sub CodeTabSaveAndLeavingBoxWriteRawTextAndEmptyBoxShowsMessage()
         Dim folder = Ui.MakeProject("Code", Ui.KeyStep("a", False, 100))
         Ui.Open("Code")
+        Ui.Do(Sub()
+                  Ui.Main.Code_txt.Text = "x"
+                  Ui.Raise(Ui.Main.Code_txt, "OnLostFocus", EventArgs.Empty) ' no step selected yet
+              End Sub)
+        Assert.False(File.Exists(Path.Combine(folder, ".sck")))
         Dim raw = Ui.KeyStep("b", True, 200)
         Dim edited = Ui.KeyStep("c", False, 300)
         Ui.Do(Sub()

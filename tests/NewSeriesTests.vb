@@ -21,7 +21,7 @@ Public Class NewSeriesTests
 
     <Fact>
     Sub CheckValidRefusesEmptyNameAndNamesWithSlashBackslashQuestionMarkOrStar()
-        For Each bad In {"", "a/b", "a\b", "a?", "a*"}
+        For Each bad In {"", "a/b", "a\b", "a?", "a*", ".", ".."}
             Assert.False(Ui.Main.CheckValid(bad), bad)
         Next
         Assert.True(Ui.Main.CheckValid("Demo 2"))
@@ -33,6 +33,8 @@ Public Class NewSeriesTests
         Assert.True(Ui.Modal(Dialog, Sub() Ui.Main.NewToolStripMenuItem.PerformClick(),
                              Sub()
                                  Dialog.Name_txt.Text = "a?b"
+                                 Assert.Equal("The name is either empty or contains illegal characters!", Ui.Answer(DialogResult.OK, Sub() Dialog.OK_Button.PerformClick()))
+                                 Dialog.Name_txt.Text = ".."
                                  Assert.Equal("The name is either empty or contains illegal characters!", Ui.Answer(DialogResult.OK, Sub() Dialog.OK_Button.PerformClick()))
                                  Assert.True(Dialog.Visible)
                                  Dialog.Name_txt.Text = "Taken"

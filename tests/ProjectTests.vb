@@ -5,9 +5,13 @@ Public Class ProjectTests
     Sub ClearAllDeletesOpenProjectAndResetsWindow()
         Dim folder = Ui.MakeProject("Doomed", Ui.MouseStep("Left", 1, 2, 300))
         Ui.Open("Doomed")
-        Ui.Do(Sub() Ui.Main.Actions_lbx.SelectedIndex = 0)
+        Ui.Do(Sub()
+                  Ui.Main.Actions_lbx.SelectedIndex = 0
+                  Ui.Main.Play_btn.PerformClick()
+              End Sub)
         Assert.Equal("Project successfully cleared!", Ui.Answer(DialogResult.OK, Sub() Ui.Main.ClearAllToolStripMenuItem.PerformClick()))
         Assert.False(Directory.Exists(folder))
+        Assert.True(Ui.WaitFor(Function() Not Ui.Main.Play_tmr.Enabled)) ' the running playback ends
         Ui.Do(Sub()
                   Assert.Equal("", Ui.Main.CP)
                   Assert.Equal("GarvoRa", Ui.Main.Text)

@@ -37,11 +37,18 @@ Module Ui
 
     ''' <summary>Runs the action on the forms' thread.</summary>
     Sub [Do](action As Action)
-        Main.Invoke(action)
+        [Get](Function()
+                  action()
+                  Return True
+              End Function)
     End Sub
 
+    ''' <summary>Fails, instead of waiting for ever, when the forms' thread stops answering, as after an unhandled exception.</summary>
     Function [Get](Of T)(value As Func(Of T)) As T
-        Return CType(Main.Invoke(value), T)
+        If Not Main.InvokeRequired Then Return value()
+        Dim run = Main.BeginInvoke(value)
+        If Not run.AsyncWaitHandle.WaitOne(30000) Then Throw New TimeoutException("The forms' thread stopped answering")
+        Return CType(Main.EndInvoke(run), T)
     End Function
 
     ''' <summary>
