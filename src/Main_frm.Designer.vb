@@ -36,9 +36,9 @@ Partial Class Main_frm
         Me.PlayToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.StopToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ClearAllToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.EditToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.UndoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.RedoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AddToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MouseClickToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.KeyboardInputToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.NotesToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ShortcutsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -85,7 +85,7 @@ Partial Class Main_frm
         '
         'Main_mst
         '
-        Me.Main_mst.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.ProjectToolStripMenuItem, Me.EditToolStripMenuItem, Me.ToolsToolStripMenuItem, Me.ShortcutsToolStripMenuItem})
+        Me.Main_mst.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.ProjectToolStripMenuItem, Me.AddToolStripMenuItem, Me.ToolsToolStripMenuItem, Me.ShortcutsToolStripMenuItem})
         Me.Main_mst.Location = New System.Drawing.Point(0, 0)
         Me.Main_mst.Name = "Main_mst"
         Me.Main_mst.Size = New System.Drawing.Size(576, 24)
@@ -172,28 +172,28 @@ Partial Class Main_frm
         Me.ClearAllToolStripMenuItem.Size = New System.Drawing.Size(137, 22)
         Me.ClearAllToolStripMenuItem.Text = "Clear All"
         '
-        'EditToolStripMenuItem
+        'AddToolStripMenuItem
         '
-        Me.EditToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.UndoToolStripMenuItem, Me.RedoToolStripMenuItem})
-        Me.EditToolStripMenuItem.Name = "EditToolStripMenuItem"
-        Me.EditToolStripMenuItem.Size = New System.Drawing.Size(41, 20)
-        Me.EditToolStripMenuItem.Text = "&Add"
+        Me.AddToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MouseClickToolStripMenuItem, Me.KeyboardInputToolStripMenuItem})
+        Me.AddToolStripMenuItem.Name = "AddToolStripMenuItem"
+        Me.AddToolStripMenuItem.Size = New System.Drawing.Size(41, 20)
+        Me.AddToolStripMenuItem.Text = "&Add"
         '
-        'UndoToolStripMenuItem
+        'MouseClickToolStripMenuItem
         '
-        Me.UndoToolStripMenuItem.Image = My.Resources.Resources.computer_16
-        Me.UndoToolStripMenuItem.Name = "UndoToolStripMenuItem"
-        Me.UndoToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.M), System.Windows.Forms.Keys)
-        Me.UndoToolStripMenuItem.Size = New System.Drawing.Size(196, 22)
-        Me.UndoToolStripMenuItem.Text = "Mouse Click"
+        Me.MouseClickToolStripMenuItem.Image = My.Resources.Resources.computer_16
+        Me.MouseClickToolStripMenuItem.Name = "MouseClickToolStripMenuItem"
+        Me.MouseClickToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.M), System.Windows.Forms.Keys)
+        Me.MouseClickToolStripMenuItem.Size = New System.Drawing.Size(196, 22)
+        Me.MouseClickToolStripMenuItem.Text = "Mouse Click"
         '
-        'RedoToolStripMenuItem
+        'KeyboardInputToolStripMenuItem
         '
-        Me.RedoToolStripMenuItem.Image = My.Resources.Resources.add_16
-        Me.RedoToolStripMenuItem.Name = "RedoToolStripMenuItem"
-        Me.RedoToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.K), System.Windows.Forms.Keys)
-        Me.RedoToolStripMenuItem.Size = New System.Drawing.Size(196, 22)
-        Me.RedoToolStripMenuItem.Text = "Keyboard Input"
+        Me.KeyboardInputToolStripMenuItem.Image = My.Resources.Resources.add_16
+        Me.KeyboardInputToolStripMenuItem.Name = "KeyboardInputToolStripMenuItem"
+        Me.KeyboardInputToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.K), System.Windows.Forms.Keys)
+        Me.KeyboardInputToolStripMenuItem.Size = New System.Drawing.Size(196, 22)
+        Me.KeyboardInputToolStripMenuItem.Text = "Keyboard Input"
         '
         'ToolsToolStripMenuItem
         '
@@ -585,9 +585,9 @@ Partial Class Main_frm
     Friend WithEvents SaveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents toolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents EditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents UndoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents RedoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MouseClickToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KeyboardInputToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Main_tbc As System.Windows.Forms.TabControl
     Friend WithEvents Design_tbp As System.Windows.Forms.TabPage

@@ -178,7 +178,7 @@ Public Class Main_frm
             End If
         End If
     End Sub
-    Private Sub UndoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UndoToolStripMenuItem.Click
+    Private Sub MouseClickToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MouseClickToolStripMenuItem.Click
         If Not CP = "" Then
             ' The new step takes number Count + 1. An existing file with that number is never
             ' overwritten, and nothing is added in that case.
@@ -190,7 +190,7 @@ Public Class Main_frm
             End If
         End If
     End Sub
-    Private Sub RedoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RedoToolStripMenuItem.Click
+    Private Sub KeyboardInputToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KeyboardInputToolStripMenuItem.Click
         If Not CP = "" Then
             If Not (System.IO.File.Exists(RD & "" & CP & "\" & (Actions_lbx.Items.Count + 1) & ".sck")) Then
                 ' A new keyboard step starts with a sample message, no Enter and a 3000 ms delay.
