@@ -40,7 +40,7 @@ Partial Class Main_frm
         Me.MouseClickToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.KeyboardInputToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.NotesToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.NotesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ShortcutsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CaptureCordsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Main_tbc = New System.Windows.Forms.TabControl()
@@ -197,18 +197,18 @@ Partial Class Main_frm
         '
         'ToolsToolStripMenuItem
         '
-        Me.ToolsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NotesToolStripMenuItem1})
+        Me.ToolsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NotesToolStripMenuItem})
         Me.ToolsToolStripMenuItem.Name = "ToolsToolStripMenuItem"
         Me.ToolsToolStripMenuItem.Size = New System.Drawing.Size(48, 20)
         Me.ToolsToolStripMenuItem.Text = "&Tools"
         '
-        'NotesToolStripMenuItem1
+        'NotesToolStripMenuItem
         '
-        Me.NotesToolStripMenuItem1.Image = My.Resources.Resources.documents_16
-        Me.NotesToolStripMenuItem1.Name = "NotesToolStripMenuItem1"
-        Me.NotesToolStripMenuItem1.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.N), System.Windows.Forms.Keys)
-        Me.NotesToolStripMenuItem1.Size = New System.Drawing.Size(144, 22)
-        Me.NotesToolStripMenuItem1.Text = "Notes"
+        Me.NotesToolStripMenuItem.Image = My.Resources.Resources.documents_16
+        Me.NotesToolStripMenuItem.Name = "NotesToolStripMenuItem"
+        Me.NotesToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.N), System.Windows.Forms.Keys)
+        Me.NotesToolStripMenuItem.Size = New System.Drawing.Size(144, 22)
+        Me.NotesToolStripMenuItem.Text = "Notes"
         '
         'ShortcutsToolStripMenuItem
         '
@@ -603,7 +603,7 @@ Partial Class Main_frm
     Friend WithEvents MouseButton_cmb As System.Windows.Forms.ComboBox
     Friend WithEvents ProjectToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PlayToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents NotesToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NotesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Delay_txt As System.Windows.Forms.TextBox
     Friend WithEvents Delay_lbl As System.Windows.Forms.Label
     Friend WithEvents Message_lbl As System.Windows.Forms.Label

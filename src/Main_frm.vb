@@ -362,7 +362,7 @@ Public Class Main_frm
         End If
     End Sub
 
-    Private Sub NotesToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NotesToolStripMenuItem1.Click
+    Private Sub NotesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NotesToolStripMenuItem.Click
         If Not CP = "" Then
             Notes.ShowDialog()
         End If

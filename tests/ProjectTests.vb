@@ -29,7 +29,7 @@ Public Class ProjectTests
         File.WriteAllText(Path.Combine(folder, "Notes.scn"), "old notes")
         Ui.Open("Noted")
         Dim notes As GarvoRa.Notes = Ui.Get(Function() GarvoRa.My.MyProject.Forms.Notes)
-        Assert.True(Ui.Modal(notes, Sub() Ui.Main.NotesToolStripMenuItem1.PerformClick(),
+        Assert.True(Ui.Modal(notes, Sub() Ui.Main.NotesToolStripMenuItem.PerformClick(),
                              Sub()
                                  Assert.Equal("old notes", notes.Notes_txt.Text)
                                  notes.Notes_txt.Text = "new notes"
