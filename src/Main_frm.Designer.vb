@@ -72,7 +72,7 @@ Partial Class Main_frm
         Me.Actions_lbx = New System.Windows.Forms.ListBox()
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
         Me.Play_tmr = New System.Windows.Forms.Timer(Me.components)
-        Me.Cods_lbl = New System.Windows.Forms.Timer(Me.components)
+        Me.Cords_tmr = New System.Windows.Forms.Timer(Me.components)
         Me.Main_mst.SuspendLayout()
         Me.Main_tbc.SuspendLayout()
         Me.Design_tbp.SuspendLayout()
@@ -539,10 +539,10 @@ Partial Class Main_frm
         '
         Me.Play_tmr.Interval = 3000
         '
-        'Cods_lbl
+        'Cords_tmr
         '
-        Me.Cods_lbl.Enabled = True
-        Me.Cods_lbl.Interval = 10
+        Me.Cords_tmr.Enabled = True
+        Me.Cords_tmr.Interval = 10
         '
         'Main_frm
         '
@@ -619,7 +619,7 @@ Partial Class Main_frm
     Friend WithEvents Play_btn As System.Windows.Forms.Button
     Friend WithEvents StopToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Cords_lbl As System.Windows.Forms.Label
-    Friend WithEvents Cods_lbl As System.Windows.Forms.Timer
+    Friend WithEvents Cords_tmr As System.Windows.Forms.Timer
     Friend WithEvents ShortcutsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CaptureCordsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ClearAllToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -318,7 +318,7 @@ Public Class Main_frm
     ''' Runs every 10 ms to show the live cursor position, so screen coordinates can be read off for
     ''' X and Y.
     ''' </summary>
-    Private Sub Cods_lbl_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cods_lbl.Tick
+    Private Sub Cords_tmr_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cords_tmr.Tick
         Cords_lbl.Text = Cursor.Position.X & ", " & Cursor.Position.Y
     End Sub
     ''' <summary>
