@@ -71,7 +71,6 @@ Public Class Main_frm
     ''' The URL prefix and ".sck" are stripped from each entry.
     ''' </summary>
     Function RecursiveSearch(ByVal URL As String, ByVal Filter As String, ByVal Listbox As ListBox)
-        Dim dir As New DirectoryInfo(URL)
         For Each sFile As String In My.Computer.FileSystem.GetFiles(URL, FileIO.SearchOption.SearchAllSubDirectories, Filter).OrderBy(Function(f) Val(Path.GetFileName(f)))
             Listbox.Items.Add(sFile.Replace("/", "\").Replace(URL.Replace("/", "\") & "\", "").Replace(".sck", ""))
         Next
@@ -110,9 +109,9 @@ Public Class Main_frm
         ' first.
         If Not CP = "" Then
             If Not Actions_lbx.Items.Count = 0 Then
-                ' 46 is the Delete key. It always removes the highest-numbered step, whatever is
+                ' The Delete key always removes the highest-numbered step, whatever is
                 ' selected, so the remaining steps stay numbered 1 to n for playback.
-                If e.KeyValue = 46 Then
+                If e.KeyValue = Keys.Delete Then
                     KillFile(RD & "" & CP & "\" & Actions_lbx.Items.Count & ".sck")
                     Actions_lbx.Items.RemoveAt(Actions_lbx.Items.Count - 1)
                     ActionCount_lbl.Text = Actions_lbx.Items.Count & " Action(s)"
@@ -243,8 +242,7 @@ Public Class Main_frm
         If [Type] = "MouseClick" Then
             SetCursorPos(X, Y)
             Dim lpPoint As Point
-            Dim success As Long
-            success = GetCursorPos(lpPoint)
+            GetCursorPos(lpPoint)
             If MouseType = "Right" Then
                 ' dwFlags carries no move flag, so dx and dy do not move the pointer. The click
                 ' lands where SetCursorPos has just put it.
